@@ -425,7 +425,12 @@ Public Class MainForm
 
     Private Sub linkLabelManual_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkLabelManual.LinkClicked
         Try
-            System.Diagnostics.Process.Start(UserSettings.UsersGuideFilePath)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                ' Mono's shell execute does not hand a document to the desktop's opener.
+                System.Diagnostics.Process.Start("xdg-open", """" & UserSettings.UsersGuideFilePath & """")
+            Else
+                System.Diagnostics.Process.Start(UserSettings.UsersGuideFilePath)
+            End If
         Catch
         End Try
     End Sub

@@ -32,4 +32,31 @@ Namespace DCAdmin
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
     Public Delegate Sub GetUsableGeoServerCompletedEventHandler(ByVal sender As Object, ByVal e As GetUsableGeoServerCompletedEventArgs)
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetUsableNWInfosCompletedEventHandler(ByVal sender As Object, ByVal e As GetUsableNWInfosCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetUserInformationCompletedEventHandler(ByVal sender As Object, ByVal e As GetUserInformationCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetUserInformation2CompletedEventHandler(ByVal sender As Object, ByVal e As GetUserInformation2CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub VarifyStartInvokeCompletedEventHandler(ByVal sender As Object, ByVal e As VarifyStartInvokeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub NoticeEndInvokeCompletedEventHandler(ByVal sender As Object, ByVal e As NoticeEndInvokeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SetDCListenerStatusCompletedEventHandler(ByVal sender As Object, ByVal e As SetDCListenerStatusCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SetSpeedChangeStatusCompletedEventHandler(ByVal sender As Object, ByVal e As SetSpeedChangeStatusCompletedEventArgs)
+
 End Namespace

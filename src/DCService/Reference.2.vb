@@ -1832,4 +1832,781 @@ Namespace DCService
         End Property
     End Class
     
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetNearestNodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property Locs() As Loc()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Loc())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NWInfo() As NWInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),NWInfo)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class EnumNearNodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property Locs() As Loc()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Loc())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NWInfo() As NWInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),NWInfo)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetNetworkInfoCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NWInfo() As NWInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),NWInfo)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetSpeedCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property SpeedAB() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property SpeedBA() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NodeALon() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(3),String)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NodeALat() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(4),String)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NodeBLon() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(5),String)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NodeBLat() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(6),String)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetSpeed2CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property SpeedAB() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property SpeedBA() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NodeA() As NodePnt
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(3),NodePnt)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NodeB() As NodePnt
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(4),NodePnt)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NWInfo() As NWInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(5),NWInfo)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class SetSpeedCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property OldSpeedAB() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property OldSpeedBA() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class SetSpeed2CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property OldSpeedAB() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property OldSpeedBA() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NWInfo() As NWInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(3),NWInfo)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetListenerProcessInfoCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetDCWSMessageCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetLinkWithinRectCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property LinkCodes() As String()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),String())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property LinkCodesNum() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CalcStraightLineCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property Locs() As Loc()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Loc())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property Pnts() As Pnt()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Pnt())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property NWInfo() As NWInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(3),NWInfo)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetRoadKindCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadKind() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetRoadWidthCodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadWidthCode() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetRoadInfoAndLinkShapeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property CensusTraffic() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadKind() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadWidthCode() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(3),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property LinkShape() As Pnt()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(4),Pnt())
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetRoadInfoWithinRectCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadInfos() As RoadInfo()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),RoadInfo())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadInfosNum() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetRoadInfoDistanceCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadInfos() As RoadInfo()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),RoadInfo())
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property RoadInfosNum() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),Integer)
+            End Get
+        End Property
+    End Class
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub InvokeServiceCompletedEventHandler(ByVal sender As Object, ByVal e As InvokeServiceCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub InvokeServiceSeparateCompletedEventHandler(ByVal sender As Object, ByVal e As InvokeServiceSeparateCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetNearestLinkCompletedEventHandler(ByVal sender As Object, ByVal e As GetNearestLinkCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetNearestLink2CompletedEventHandler(ByVal sender As Object, ByVal e As GetNearestLink2CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetCensusTrafficAndLinkShapeCompletedEventHandler(ByVal sender As Object, ByVal e As GetCensusTrafficAndLinkShapeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcRouteCompletedEventHandler(ByVal sender As Object, ByVal e As CalcRouteCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcOptRouteCompletedEventHandler(ByVal sender As Object, ByVal e As CalcOptRouteCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcAreaCompletedEventHandler(ByVal sender As Object, ByVal e As CalcAreaCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcArea2CompletedEventHandler(ByVal sender As Object, ByVal e As CalcArea2CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcArea3CompletedEventHandler(ByVal sender As Object, ByVal e As CalcArea3CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcOneWayCompletedEventHandler(ByVal sender As Object, ByVal e As CalcOneWayCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcOneWay2CompletedEventHandler(ByVal sender As Object, ByVal e As CalcOneWay2CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcOneWay3CompletedEventHandler(ByVal sender As Object, ByVal e As CalcOneWay3CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcOneWay4CompletedEventHandler(ByVal sender As Object, ByVal e As CalcOneWay4CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetNearestNodeCompletedEventHandler(ByVal sender As Object, ByVal e As GetNearestNodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub EnumNearNodeCompletedEventHandler(ByVal sender As Object, ByVal e As EnumNearNodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetNetworkInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetNetworkInfoCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetSpeedCompletedEventHandler(ByVal sender As Object, ByVal e As GetSpeedCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetSpeed2CompletedEventHandler(ByVal sender As Object, ByVal e As GetSpeed2CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SetSpeedCompletedEventHandler(ByVal sender As Object, ByVal e As SetSpeedCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SetSpeed2CompletedEventHandler(ByVal sender As Object, ByVal e As SetSpeed2CompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetListenerProcessInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetListenerProcessInfoCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetDCWSMessageCompletedEventHandler(ByVal sender As Object, ByVal e As GetDCWSMessageCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetLinkWithinRectCompletedEventHandler(ByVal sender As Object, ByVal e As GetLinkWithinRectCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CalcStraightLineCompletedEventHandler(ByVal sender As Object, ByVal e As CalcStraightLineCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetRoadKindCompletedEventHandler(ByVal sender As Object, ByVal e As GetRoadKindCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetRoadWidthCodeCompletedEventHandler(ByVal sender As Object, ByVal e As GetRoadWidthCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetRoadInfoAndLinkShapeCompletedEventHandler(ByVal sender As Object, ByVal e As GetRoadInfoAndLinkShapeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetRoadInfoWithinRectCompletedEventHandler(ByVal sender As Object, ByVal e As GetRoadInfoWithinRectCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetRoadInfoDistanceCompletedEventHandler(ByVal sender As Object, ByVal e As GetRoadInfoDistanceCompletedEventArgs)
+
 End Namespace

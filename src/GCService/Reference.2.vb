@@ -1645,4 +1645,53 @@ Namespace GCService
             End Get
         End Property
     End Class
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub InvokeServiceCompletedEventHandler(ByVal sender As Object, ByVal e As InvokeServiceCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub InvokeServiceSeparateCompletedEventHandler(ByVal sender As Object, ByVal e As InvokeServiceSeparateCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SearchAddressCompletedEventHandler(ByVal sender As Object, ByVal e As SearchAddressCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SearchAddressCodeCompletedEventHandler(ByVal sender As Object, ByVal e As SearchAddressCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CountLowerAddressByCodeCompletedEventHandler(ByVal sender As Object, ByVal e As CountLowerAddressByCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub EnumLowerAddressByCodeCompletedEventHandler(ByVal sender As Object, ByVal e As EnumLowerAddressByCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CreateFullAddressByCodeCompletedEventHandler(ByVal sender As Object, ByVal e As CreateFullAddressByCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetNearestAddressCompletedEventHandler(ByVal sender As Object, ByVal e As GetNearestAddressCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SearchZipCompletedEventHandler(ByVal sender As Object, ByVal e As SearchZipCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CountAddressByZipCompletedEventHandler(ByVal sender As Object, ByVal e As CountAddressByZipCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub EnumAddressByZipCompletedEventHandler(ByVal sender As Object, ByVal e As EnumAddressByZipCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetGCWSMessageCompletedEventHandler(ByVal sender As Object, ByVal e As GetGCWSMessageCompletedEventArgs)
+
 End Namespace

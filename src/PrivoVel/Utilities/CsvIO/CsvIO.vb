@@ -259,4 +259,122 @@ Namespace PrivoVel.Utilities.CsvIO
 
         Private writer_ As TextWriter
     End Class
+    Public Class CsvReader
+        Implements IDisposable
+        ''' <summary>
+        ''' CsvReaderクラスの新しいインスタンスを初期化する。
+        ''' </summary>
+        ''' <param name="reader">csvデータを読み込むTextReaderオブジェクト</param>
+        ''' <param name="hasHeader">先頭行が見出し行の場合true（ReadAllRecordsは読み飛ばす）</param>
+        ''' <param name="delimiter">区切り文字</param>
+        ''' <param name="quote">引用符</param>
+        Public Sub New(reader As TextReader, hasHeader As Boolean, delimiter As Delimiter, quote As QuotationMark)
+            ' From here on the reader belongs to this instance, and Dispose disposes it.
+            reader_ = reader
+            hasHeader_ = hasHeader
+            delimiter_ = delimiter
+            quotationMark_ = quote
+        End Sub
+
+        ''' <summary>
+        ''' trueの場合、引用符で囲まれたフィールド内の二重の引用符（""）を一つの引用符として読む。
+        ''' falseの場合は二重のまま残す。
+        ''' </summary>
+        Public Property RemoveEscapeDoubleQuotes() As Boolean = True
+
+        ''' <summary>
+        ''' 全てのレコードを読み込む。空行はレコードにならない。
+        ''' </summary>
+        ''' <returns>読み込んだレコードの配列</returns>
+        Public Function ReadAllRecords() As CsvRecord()
+            Dim records As New List(Of CsvRecord)()
+            Dim text As String = reader_.ReadToEnd()
+            Dim record As New CsvRecord(delimiter_, quotationMark_)
+            Dim token As New StringBuilder()
+            Dim inQuotes As Boolean = False
+            Dim lineHasContent As Boolean = False
+
+            Dim i As Integer = 0
+            While i < text.Length
+                Dim c As Char = text(i)
+                If inQuotes Then
+                    If c <> DoubleQuote Then
+                        token.Append(c)
+                    ElseIf i + 1 < text.Length AndAlso text(i + 1) = DoubleQuote Then
+                        ' An escaped quote inside a quoted field.
+                        token.Append(If(RemoveEscapeDoubleQuotes, """", """"""))
+                        i += 1
+                    Else
+                        inQuotes = False
+                    End If
+                ElseIf c = DoubleQuote AndAlso quotationMark_ <> QuotationMark.None Then
+                    inQuotes = True
+                    lineHasContent = True
+                ElseIf c = record.DelimiterCharacter Then
+                    record.Add(token.ToString())
+                    token.Clear()
+                    lineHasContent = True
+                ElseIf c = ControlChars.Cr OrElse c = ControlChars.Lf Then
+                    If c = ControlChars.Cr AndAlso i + 1 < text.Length AndAlso text(i + 1) = ControlChars.Lf Then
+                        i += 1
+                    End If
+                    ' A blank line gives no record.
+                    If lineHasContent Then
+                        record.Add(token.ToString())
+                        records.Add(record)
+                        record = New CsvRecord(delimiter_, quotationMark_)
+                        token.Clear()
+                        lineHasContent = False
+                    End If
+                Else
+                    token.Append(c)
+                    lineHasContent = True
+                End If
+                i += 1
+            End While
+
+            If inQuotes Then
+                Throw New InvalidDataException("引用符が閉じられていません。")
+            End If
+            If lineHasContent Then
+                record.Add(token.ToString())
+                records.Add(record)
+            End If
+
+            If hasHeader_ AndAlso records.Count > 0 Then
+                records.RemoveAt(0)
+            End If
+
+            Return records.ToArray()
+        End Function
+
+        ''' <summary>
+        ''' TextReaderを解放する。
+        ''' </summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Dispose(True)
+            GC.SuppressFinalize(Me)
+        End Sub
+
+        Protected Overridable Sub Dispose(disposing As Boolean)
+            If Not alreadyDisposed_ Then
+                If disposing Then
+                    reader_.Dispose()
+                End If
+
+                alreadyDisposed_ = True
+            End If
+        End Sub
+        Private alreadyDisposed_ As Boolean
+
+        Private reader_ As TextReader
+        Private hasHeader_ As Boolean
+        Private delimiter_ As Delimiter
+        Private quotationMark_ As QuotationMark
+
+        ''' <summary>
+        ''' 二重引用符（ダブルクォーテーション）
+        ''' </summary>
+        Private Shared ReadOnly DoubleQuote As Char = """"c
+    End Class
 End Namespace
