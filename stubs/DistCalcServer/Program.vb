@@ -139,7 +139,7 @@ Public Class Server
                 End If
             Case "GetUsableDCServer"
                 Dim nwid As String = Child(Child(call_, "NWInfo"), "NWID").InnerText
-                Dim usable As Boolean = account IsNot Nothing AndAlso account.SelectSingleNode("Network[@NWID='" & nwid.Replace("'", "") & "']") IsNot Nothing
+                Dim usable As Boolean = account IsNot Nothing AndAlso account.GetElementsByTagName("Network").OfType(Of XmlElement)().Any(Function(network) network.GetAttribute("NWID") = nwid)
                 writer.WriteElementString(operation & "Result", ns, XmlConvert.ToString(usable))
                 If usable Then
                     Dim environ As XmlElement = Child(call_, "Environ")
@@ -152,13 +152,8 @@ Public Class Server
                     writer.WriteEndElement()
                 End If
             Case "CalcRoute", "CalcOptRoute"
-                Dim locs As New List(Of XmlElement)()
                 Dim locsElement As XmlElement = Child(call_, "Locs")
-                If locsElement IsNot Nothing Then
-                    For Each node As XmlNode In locsElement.ChildNodes
-                        If TypeOf node Is XmlElement Then locs.Add(DirectCast(node, XmlElement))
-                    Next
-                End If
+                Dim locs As List(Of XmlElement) = If(locsElement Is Nothing, New List(Of XmlElement)(), locsElement.ChildNodes.OfType(Of XmlElement)().ToList())
                 Dim result As Integer = CalcRoute(account, locs, operation = "CalcOptRoute")
                 writer.WriteElementString(operation & "Result", ns, XmlConvert.ToString(result))
                 If locsElement IsNot Nothing Then

@@ -259,6 +259,7 @@ Namespace PrivoVel.Utilities.CsvIO
 
         Private writer_ As TextWriter
     End Class
+
     Public Class CsvReader
         Implements IDisposable
         ''' <summary>
@@ -284,6 +285,7 @@ Namespace PrivoVel.Utilities.CsvIO
 
         ''' <summary>
         ''' 全てのレコードを読み込む。空行はレコードにならない。
+        ''' 引用符が閉じられていない場合はInvalidDataExceptionを投げる。
         ''' </summary>
         ''' <returns>読み込んだレコードの配列</returns>
         Public Function ReadAllRecords() As CsvRecord()
