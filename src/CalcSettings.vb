@@ -47,6 +47,9 @@ Friend Class CalcSettings
     ''' <summary>通過道路の出力：0 = 出力しない</summary>
     Public Shared ReadOnly RnsOutput As Integer = 0
 
+    ''' <summary>有料道路区間の出力：0 = 出力しない</summary>
+    Public Shared ReadOnly TrdsOutput As Integer = 0
+
     ''' <summary>高速道路情報の出力：0 = 出力しない</summary>
     Public Shared ReadOnly HighwayOutput As Integer = 0
 

@@ -75,7 +75,7 @@ Public Class MainForm
                 .Transport = CalcSettings.Transport,
                 .PntsOutput = CalcSettings.PntsOutput,
                 .RnsOutput = CalcSettings.RnsOutput,
-                .TrdsOutput = CalcSettings.Transport,
+                .TrdsOutput = CalcSettings.TrdsOutput,
                 .HighwayOutput = CalcSettings.HighwayOutput,
                 .TollOutput = CalcSettings.TollOutput,
                 .RouteKind = CalcSettings.RouteKind
@@ -97,10 +97,10 @@ Public Class MainForm
             ' timerCalcWait_Tick counts the wait from this moment.
             user_.UpdateLastDCTime()
 
-            ' The run's summary totals are taken from the last stop's Time and Dist. Dist is
-            ' divided by 1000 for kilometres, so 12345 is shown as 12.345.
-            Dim allTime As Integer = locs(locs.Length - 1).Time
-            Dim allDist As Double = locs(locs.Length - 1).Dist / 1000.0
+            ' The run's summary totals are taken from the last stop's Time and Dist, or are 0 with
+            ' no stops. Dist is divided by 1000 for kilometres, so 12345 is shown as 12.345.
+            Dim allTime As Integer = If(locs.Length > 0, locs(locs.Length - 1).Time, 0)
+            Dim allDist As Double = If(locs.Length > 0, locs(locs.Length - 1).Dist / 1000.0, 0.0)
 
             ' The output file is written whether the calculation succeeded or failed.
             If result = 0 Then
@@ -116,7 +116,9 @@ Public Class MainForm
         Catch webEx As System.Net.WebException
             messages.AppendLine("通信エラーが発生しました。")
             messages.AppendLine(webEx.Message)
-        Catch
+        Catch ex As Exception
+            messages.AppendLine("計算中にエラーが発生しました。")
+            messages.AppendLine(ex.Message)
         End Try
 
         Return messages.ToString()

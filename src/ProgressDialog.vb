@@ -26,18 +26,21 @@ Public Class ProgressDialog
             'ダイアログの Owner を設定しない事。Owner を設定すると他のプロセスを実行できない。
             Dim uiScheduler As TaskScheduler = TaskScheduler.FromCurrentSynchronizationContext()
             ' The continuation runs on the UI thread whether action completed or threw. It is
-            ' posted to the message loop, so Close runs only once ShowDialog is pumping.
-            Task.Factory.StartNew(Sub()
+            ' posted to the message loop, so Close runs only once ShowDialog is pumping. What action
+            ' threw is passed on to the continuation and thrown from Run once the dialog has closed.
+            Dim closing As Task = Task.Factory.StartNew(Sub()
                                       dialog.isRunning_ = True
                                       action.Invoke()
-                                  End Sub).ContinueWith(Sub(notUse)
+                                  End Sub).ContinueWith(Sub(worker)
                                                             ' The flag must be cleared before Close; otherwise
                                                             ' FormClosing cancels the close and ShowDialog never
                                                             ' returns.
                                                             dialog.isRunning_ = False
                                                             dialog.Close()
+                                                            worker.GetAwaiter().GetResult()
                                                         End Sub, uiScheduler)
             dialog.ShowDialog()
+            closing.GetAwaiter().GetResult()
         End Using
     End Sub
 

@@ -132,6 +132,8 @@ Public Class CalcTests
         Assert.That(Run("small", "pass03", Stops.Take(3).ToArray()), Does.Contain("計算可能な最大地点数は2カ所です。").And.Not.Contain("成功"))
         Assert.That(Run("user01", "pass01", {"""東京駅"",""未閉じの引用符,139.7671,35.6812"}), Does.Contain("入力ファイルの読み込みに失敗しました。"))
         Assert.That(Run("user01", "pass01", Stops, "http://127.0.0.2/dcadmin/admin.asmx"), Does.Contain("通信エラーが発生しました。"))
+        Assert.That(Run("user01", "pass01", Stops, "http://127.0.0.1:8O/dcadmin/admin.asmx"), Does.StartWith("計算中にエラーが発生しました。"))
+        Assert.Throws(Of IOException)(Sub() ZaldeZa.ProgressDialog.Run(Sub() Throw New IOException(), "計算中"))
 
         Dim results As String = Run("user01", "pass01", {Stops(0), """どこか"",""住所不明"",139.7,north"})
         Assert.That(results, Does.Contain("失敗" & Environment.NewLine & "経度・緯度が正しくない地点があります。"))

@@ -41,5 +41,6 @@ Public Class CsvIOTests
             Assert.That(text.ToString(), [Is].EqualTo("""a,b"",""say """"hi"""""",""""" & Environment.NewLine & """東京駅""" & Environment.NewLine))
             Assert.That(Read(text.ToString(), False), [Is].EqualTo({New String() {"a,b", "say ""hi""", ""}, New String() {"東京駅"}}))
         End Using
+        Assert.That(New CsvRecord(quote:=QuotationMark.None, tokens:={"say ""hi""", "x"}).ToString(), [Is].EqualTo("say ""hi"",x"))
     End Sub
 End Class

@@ -121,9 +121,9 @@ Namespace PrivoVel.Utilities.CsvIO
 
             Dim sb As New StringBuilder()
             For Each token In tokens_
-                ' Quotes are doubled even when QuotationMark is None. With Comma and Double,
-                ' tokens a"b and c give "a""b","c".
-                Dim escapeToken As String = AddEscapeDoubleQuote(token)
+                ' Quotes are doubled only inside quoted tokens. With Comma and Double, tokens a"b
+                ' and c give "a""b","c"; with None they give a"b,c.
+                Dim escapeToken As String = If(QuotationMark = QuotationMark.None, token, AddEscapeDoubleQuote(token))
                 sb.Append(EnclosedWithinQuotes(escapeToken, QuotationMark))
                 sb.Append(DelimiterCharacter)
             Next
