@@ -1,571 +1,1697 @@
-Option Strict Off
+Option Strict On
 Option Explicit On
 
-Imports System
-Imports System.ComponentModel
-Imports System.Diagnostics
-Imports System.Web.Services
-Imports System.Web.Services.Protocols
-Imports System.Xml.Serialization
 
 Namespace GCService
     
     ''' <summary>
-    ''' SOAP client for the address lookup service. Each operation comes in three forms: a blocking
-    ''' call, an asynchronous call without user state, and an asynchronous call with user state. The
-    ''' blocking forms return results through ByRef parameters. The asynchronous forms return them
-    ''' only through the matching Completed event.
+    ''' GeoCommand is the request and reply envelope that InvokeServiceCompletedEventArgs returns at
+    ''' index 1. XmlSerializer maps each public read/write property to a child element of the same
+    ''' name, in the XML namespace given below. Renaming a property or changing that namespace
+    ''' changes what the service receives and what it reads back. XmlSerializer also needs a public
+    ''' parameterless constructor. The implicit one serves, but adding a constructor with parameters
+    ''' removes it unless a parameterless one is declared too.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class GeoCommand
+        
+        ''' <summary>
+        ''' Reference-type fields start as Nothing. When the object is written, a property that is
+        ''' Nothing produces no element. When a reply is read, an element it leaves out keeps its
+        ''' field at Nothing, so callers check each one before use.
+        ''' </summary>
+        Private commandField As String
+        
+        Private resultMessageField As String
+        
+        Private environField As Environ
+        
+        Private paramField As Param
+        
+        ''' <summary>
+        ''' Nothing and an empty array differ on the wire. Nothing writes no GeoItems element, while
+        ''' an empty array writes an empty one.
+        ''' </summary>
+        Private geoItemsField() As GeoItem
+        
+        Private geoInfoField As GeoInfo
+        
+        ''' <summary>
+        ''' Setters store the value as given, with no check. Nothing, empty or unknown command text
+        ''' goes to the service unchanged.
+        ''' </summary>
+        Public Property Command() As String
+            Get
+                Return Me.commandField
+            End Get
+            Set
+                Me.commandField = value
+            End Set
+        End Property
+        
+        Public Property ResultMessage() As String
+            Get
+                Return Me.resultMessageField
+            End Get
+            Set
+                Me.resultMessageField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' This property shares its name with its type. In an expression inside GeoCommand, a bare
+        ''' Environ means this property, not the type.
+        ''' </summary>
+        Public Property Environ() As Environ
+            Get
+                Return Me.environField
+            End Get
+            Set
+                Me.environField = value
+            End Set
+        End Property
+        
+        Public Property Param() As Param
+            Get
+                Return Me.paramField
+            End Get
+            Set
+                Me.paramField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' With IsNullable false, a Nothing entry is skipped instead of being sent as a nil
+        ''' element, so positions shift. An array of 3 with its middle entry Nothing arrives as 2
+        ''' items.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)>  _
+        Public Property GeoItems() As GeoItem()
+            Get
+                Return Me.geoItemsField
+            End Get
+            Set
+                Me.geoItemsField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' As with Environ, a bare GeoInfo in an expression here means this property, not the type.
+        ''' </summary>
+        Public Property GeoInfo() As GeoInfo
+            Get
+                Return Me.geoInfoField
+            End Get
+            Set
+                Me.geoInfoField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Identity and endpoint values carried inside a GeoCommand. All are plain text except Port,
+    ''' and none is checked here.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class Environ
+        
+        Private userIDField As String
+        
+        Private uUIDField As String
+        
+        Private hWUIDField As String
+        
+        Private wSURLField As String
+        
+        Private hostField As String
+        
+        Private portField As Integer
+        
+        Public Property UserID() As String
+            Get
+                Return Me.userIDField
+            End Get
+            Set
+                Me.userIDField = value
+            End Set
+        End Property
+        
+        Public Property UUID() As String
+            Get
+                Return Me.uUIDField
+            End Get
+            Set
+                Me.uUIDField = value
+            End Set
+        End Property
+        
+        
+        Public Property HWUID() As String
+			Get
+				Return Me.hWUIDField
+			End Get
+			Set
+				Me.hWUIDField = value
+			End Set
+        End Property
+        
+        Public Property WSURL() As String
+            Get
+                Return Me.wSURLField
+            End Get
+            Set
+                Me.wSURLField = value
+            End Set
+        End Property
+        
+        Public Property Host() As String
+            Get
+                Return Me.hostField
+            End Get
+            Set
+                Me.hostField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Port is an Integer, so it is always written, even as 0. On read, an absent element
+        ''' leaves 0, which cannot be told apart from a port sent as 0.
+        ''' </summary>
+        Public Property Port() As Integer
+            Get
+                Return Me.portField
+            End Get
+            Set
+                Me.portField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' One entry of EnumAddressByZipCompletedEventArgs.Items.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class ZipItem
+        
+        ''' <summary>
+        ''' An absent AddressLevel reads as 0, so 0 cannot mark a missing level apart from a real
+        ''' level 0. The same holds for every Integer level in the classes below.
+        ''' </summary>
+        Private addressLevelField As Integer
+        
+        Private addressCodeField As String
+        
+        Private fullAddressField As String
+        
+        Private zipField As String
+        
+        ''' <summary>
+        ''' Lon and Lat are strings in every item class, so no numeric parse or range check happens
+        ''' on this side. Their text is whatever the service sends, and callers that need numbers
+        ''' parse it themselves.
+        ''' </summary>
+        Private lonField As String
+        
+        Private latField As String
+        
+        Public Property AddressLevel() As Integer
+            Get
+                Return Me.addressLevelField
+            End Get
+            Set
+                Me.addressLevelField = value
+            End Set
+        End Property
+        
+        Public Property AddressCode() As String
+            Get
+                Return Me.addressCodeField
+            End Get
+            Set
+                Me.addressCodeField = value
+            End Set
+        End Property
+        
+        Public Property FullAddress() As String
+            Get
+                Return Me.fullAddressField
+            End Get
+            Set
+                Me.fullAddressField = value
+            End Set
+        End Property
+        
+        Public Property Zip() As String
+            Get
+                Return Me.zipField
+            End Get
+            Set
+                Me.zipField = value
+            End Set
+        End Property
+        
+        Public Property Lon() As String
+            Get
+                Return Me.lonField
+            End Get
+            Set
+                Me.lonField = value
+            End Set
+        End Property
+        
+        Public Property Lat() As String
+            Get
+                Return Me.latField
+            End Get
+            Set
+                Me.latField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' One entry of SearchZipCompletedEventArgs.Items.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class SearchZipItem
+        
+        Private searchZipField As String
+        
+        Private addressLevelField As Integer
+        
+        Private addressCodeField As String
+        
+        Private fullAddressField As String
+        
+        Private lonField As String
+        
+        Private latField As String
+        
+        Private tagField As String
+        
+        Public Property SearchZip() As String
+            Get
+                Return Me.searchZipField
+            End Get
+            Set
+                Me.searchZipField = value
+            End Set
+        End Property
+        
+        Public Property AddressLevel() As Integer
+            Get
+                Return Me.addressLevelField
+            End Get
+            Set
+                Me.addressLevelField = value
+            End Set
+        End Property
+        
+        Public Property AddressCode() As String
+            Get
+                Return Me.addressCodeField
+            End Get
+            Set
+                Me.addressCodeField = value
+            End Set
+        End Property
+        
+        Public Property FullAddress() As String
+            Get
+                Return Me.fullAddressField
+            End Get
+            Set
+                Me.fullAddressField = value
+            End Set
+        End Property
+        
+        Public Property Lon() As String
+            Get
+                Return Me.lonField
+            End Get
+            Set
+                Me.lonField = value
+            End Set
+        End Property
+        
+        Public Property Lat() As String
+            Get
+                Return Me.latField
+            End Get
+            Set
+                Me.latField = value
+            End Set
+        End Property
+        
+        Public Property Tag() As String
+            Get
+                Return Me.tagField
+            End Get
+            Set
+                Me.tagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' One entry of GetNearestAddressCompletedEventArgs.Items. SearchLon and SearchLat are strings,
+    ''' like Lon and Lat in the other item classes.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class GetNearestAddressItem
+        
+        Private searchLonField As String
+        
+        Private searchLatField As String
+        
+        Private fullAddressField As String
+        
+        ''' <summary>
+        ''' The nested AddressItem is Nothing when the reply omits it. FullAddress is a separate
+        ''' string and is not read from it.
+        ''' </summary>
+        Private addressItemField As AddressItem
+        
+        ''' <summary>
+        ''' Distance is a Double, so an absent element reads as 0 and looks like a result at zero
+        ''' distance. No unit is fixed by this class.
+        ''' </summary>
+        Private distanceField As Double
+        
+        Private tagField As String
+        
+        Public Property SearchLon() As String
+            Get
+                Return Me.searchLonField
+            End Get
+            Set
+                Me.searchLonField = value
+            End Set
+        End Property
+        
+        Public Property SearchLat() As String
+            Get
+                Return Me.searchLatField
+            End Get
+            Set
+                Me.searchLatField = value
+            End Set
+        End Property
+        
+        Public Property FullAddress() As String
+            Get
+                Return Me.fullAddressField
+            End Get
+            Set
+                Me.fullAddressField = value
+            End Set
+        End Property
+        
+        Public Property AddressItem() As AddressItem
+            Get
+                Return Me.addressItemField
+            End Get
+            Set
+                Me.addressItemField = value
+            End Set
+        End Property
+        
+        Public Property Distance() As Double
+            Get
+                Return Me.distanceField
+            End Get
+            Set
+                Me.distanceField = value
+            End Set
+        End Property
+        
+        Public Property Tag() As String
+            Get
+                Return Me.tagField
+            End Get
+            Set
+                Me.tagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Used by EnumLowerAddressByCodeCompletedEventArgs.Items and nested inside
+    ''' GetNearestAddressItem and SearchAddressCodeItem. A change here alters all three replies.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class AddressItem
+        
+        Private addressLevelField As Integer
+        
+        ''' <summary>
+        ''' UpperAddressLevel and LowerAddressLevel are independent Integers. Nothing here keeps
+        ''' them in any order relative to AddressLevel.
+        ''' </summary>
+        Private upperAddressLevelField As Integer
+        
+        Private lowerAddressLevelField As Integer
+        
+        Private addressCodeField As String
+        
+        Private addressField As String
+        
+        ''' <summary>
+        ''' Kana and KataKana are separate strings. Neither is converted from Address, or from each
+        ''' other, on this side.
+        ''' </summary>
+        Private kanaField As String
+        
+        Private kataKanaField As String
+        
+        Private zipField As String
+        
+        Private lonField As String
+        
+        Private latField As String
+        
+        Public Property AddressLevel() As Integer
+            Get
+                Return Me.addressLevelField
+            End Get
+            Set
+                Me.addressLevelField = value
+            End Set
+        End Property
+        
+        Public Property UpperAddressLevel() As Integer
+            Get
+                Return Me.upperAddressLevelField
+            End Get
+            Set
+                Me.upperAddressLevelField = value
+            End Set
+        End Property
+        
+        Public Property LowerAddressLevel() As Integer
+            Get
+                Return Me.lowerAddressLevelField
+            End Get
+            Set
+                Me.lowerAddressLevelField = value
+            End Set
+        End Property
+        
+        Public Property AddressCode() As String
+            Get
+                Return Me.addressCodeField
+            End Get
+            Set
+                Me.addressCodeField = value
+            End Set
+        End Property
+        
+        Public Property Address() As String
+            Get
+                Return Me.addressField
+            End Get
+            Set
+                Me.addressField = value
+            End Set
+        End Property
+        
+        Public Property Kana() As String
+            Get
+                Return Me.kanaField
+            End Get
+            Set
+                Me.kanaField = value
+            End Set
+        End Property
+        
+        Public Property KataKana() As String
+            Get
+                Return Me.kataKanaField
+            End Get
+            Set
+                Me.kataKanaField = value
+            End Set
+        End Property
+        
+        Public Property Zip() As String
+            Get
+                Return Me.zipField
+            End Get
+            Set
+                Me.zipField = value
+            End Set
+        End Property
+        
+        Public Property Lon() As String
+            Get
+                Return Me.lonField
+            End Get
+            Set
+                Me.lonField = value
+            End Set
+        End Property
+        
+        Public Property Lat() As String
+            Get
+                Return Me.latField
+            End Get
+            Set
+                Me.latField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' One entry of CreateFullAddressByCodeCompletedEventArgs.Items. FullAddress and the six part
+    ''' fields are stored independently. Setting a part does not rebuild FullAddress, and nothing
+    ''' checks that the parts join up to it.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class CreateFullAddressByCodeItem
+        
+        Private searchAddressCodeField As String
+        
+        Private addressLevelField As Integer
+        
+        Private addressCodeField As String
+        
+        Private fullAddressField As String
+        
+        Private prefAddressField As String
+        
+        Private cityAddressField As String
+        
+        Private streetAddressField As String
+        
+        Private blockAddressField As String
+        
+        Private houseAddressField As String
+        
+        Private otherAddressField As String
+        
+        Private tagField As String
+        
+        Public Property SearchAddressCode() As String
+            Get
+                Return Me.searchAddressCodeField
+            End Get
+            Set
+                Me.searchAddressCodeField = value
+            End Set
+        End Property
+        
+        Public Property AddressLevel() As Integer
+            Get
+                Return Me.addressLevelField
+            End Get
+            Set
+                Me.addressLevelField = value
+            End Set
+        End Property
+        
+        Public Property AddressCode() As String
+            Get
+                Return Me.addressCodeField
+            End Get
+            Set
+                Me.addressCodeField = value
+            End Set
+        End Property
+        
+        Public Property FullAddress() As String
+            Get
+                Return Me.fullAddressField
+            End Get
+            Set
+                Me.fullAddressField = value
+            End Set
+        End Property
+        
+        Public Property PrefAddress() As String
+            Get
+                Return Me.prefAddressField
+            End Get
+            Set
+                Me.prefAddressField = value
+            End Set
+        End Property
+        
+        Public Property CityAddress() As String
+            Get
+                Return Me.cityAddressField
+            End Get
+            Set
+                Me.cityAddressField = value
+            End Set
+        End Property
+        
+        Public Property StreetAddress() As String
+            Get
+                Return Me.streetAddressField
+            End Get
+            Set
+                Me.streetAddressField = value
+            End Set
+        End Property
+        
+        Public Property BlockAddress() As String
+            Get
+                Return Me.blockAddressField
+            End Get
+            Set
+                Me.blockAddressField = value
+            End Set
+        End Property
+        
+        Public Property HouseAddress() As String
+            Get
+                Return Me.houseAddressField
+            End Get
+            Set
+                Me.houseAddressField = value
+            End Set
+        End Property
+        
+        Public Property OtherAddress() As String
+            Get
+                Return Me.otherAddressField
+            End Get
+            Set
+                Me.otherAddressField = value
+            End Set
+        End Property
+        
+        Public Property Tag() As String
+            Get
+                Return Me.tagField
+            End Get
+            Set
+                Me.tagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' One entry of SearchAddressCodeCompletedEventArgs.Items. The matched address sits in the
+    ''' nested AddressItem, which can be Nothing.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class SearchAddressCodeItem
+        
+        Private searchAddressCodeField As String
+        
+        Private addressItemField As AddressItem
+        
+        Private tagField As String
+        
+        Public Property SearchAddressCode() As String
+            Get
+                Return Me.searchAddressCodeField
+            End Get
+            Set
+                Me.searchAddressCodeField = value
+            End Set
+        End Property
+        
+        Public Property AddressItem() As AddressItem
+            Get
+                Return Me.addressItemField
+            End Get
+            Set
+                Me.addressItemField = value
+            End Set
+        End Property
+        
+        Public Property Tag() As String
+            Get
+                Return Me.tagField
+            End Get
+            Set
+                Me.tagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' One entry of SearchAddressCompletedEventArgs.Items. AnalyzedAddress, RestAddress and
+    ''' FullAddress are kept exactly as received. None of them is computed from SearchAddress here.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class SearchAddressItem
+        
+        Private searchAddressField As String
+        
+        Private addressLevelField As Integer
+        
+        Private addressCodeField As String
+        
+        Private analyzedAddressField As String
+        
+        Private restAddressField As String
+        
+        Private lonField As String
+        
+        Private latField As String
+        
+        Private fullAddressField As String
+        
+        Private tagField As String
+        
+        Public Property SearchAddress() As String
+            Get
+                Return Me.searchAddressField
+            End Get
+            Set
+                Me.searchAddressField = value
+            End Set
+        End Property
+        
+        Public Property AddressLevel() As Integer
+            Get
+                Return Me.addressLevelField
+            End Get
+            Set
+                Me.addressLevelField = value
+            End Set
+        End Property
+        
+        Public Property AddressCode() As String
+            Get
+                Return Me.addressCodeField
+            End Get
+            Set
+                Me.addressCodeField = value
+            End Set
+        End Property
+        
+        Public Property AnalyzedAddress() As String
+            Get
+                Return Me.analyzedAddressField
+            End Get
+            Set
+                Me.analyzedAddressField = value
+            End Set
+        End Property
+        
+        Public Property RestAddress() As String
+            Get
+                Return Me.restAddressField
+            End Get
+            Set
+                Me.restAddressField = value
+            End Set
+        End Property
+        
+        Public Property Lon() As String
+            Get
+                Return Me.lonField
+            End Get
+            Set
+                Me.lonField = value
+            End Set
+        End Property
+        
+        Public Property Lat() As String
+            Get
+                Return Me.latField
+            End Get
+            Set
+                Me.latField = value
+            End Set
+        End Property
+        
+        Public Property FullAddress() As String
+            Get
+                Return Me.fullAddressField
+            End Get
+            Set
+                Me.fullAddressField = value
+            End Set
+        End Property
+        
+        Public Property Tag() As String
+            Get
+                Return Me.tagField
+            End Get
+            Set
+                Me.tagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' CommonParam has the same Datum, CoordinateFormat and SearchFlag members as Param, but it is
+    ''' an unrelated type. Neither converts to the other, so values are copied field by field.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class CommonParam
+        
+        ''' <summary>
+        ''' All three members are Integers and are always written, so leaving one unset sends 0
+        ''' instead of omitting it.
+        ''' </summary>
+        Private datumField As Integer
+        
+        Private coordinateFormatField As Integer
+        
+        Private searchFlagField As Integer
+        
+        Public Property Datum() As Integer
+            Get
+                Return Me.datumField
+            End Get
+            Set
+                Me.datumField = value
+            End Set
+        End Property
+        
+        Public Property CoordinateFormat() As Integer
+            Get
+                Return Me.coordinateFormatField
+            End Get
+            Set
+                Me.coordinateFormatField = value
+            End Set
+        End Property
+        
+        Public Property SearchFlag() As Integer
+            Get
+                Return Me.searchFlagField
+            End Get
+            Set
+                Me.searchFlagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Returned with every search reply, and as InvokeServiceSeparateCompletedEventArgs.outGeoInfo.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class GeoInfo
+        
+        Private folderField As String
+        
+        Private noteField As String
+        
+        ''' <summary>
+        ''' GeoID is a Guid structure, so it is never Nothing and is always written. Test it against
+        ''' a known value, not for Nothing.
+        ''' </summary>
+        Private geoIDField As System.Guid
+        
+        Public Property Folder() As String
+            Get
+                Return Me.folderField
+            End Get
+            Set
+                Me.folderField = value
+            End Set
+        End Property
+        
+        Public Property Note() As String
+            Get
+                Return Me.noteField
+            End Get
+            Set
+                Me.noteField = value
+            End Set
+        End Property
+        
+        Public Property GeoID() As System.Guid
+            Get
+                Return Me.geoIDField
+            End Get
+            Set
+                Me.geoIDField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Carried in GeoCommand.GeoItems and InvokeServiceSeparateCompletedEventArgs.outGeoItems.
+    ''' ResultLevel, UpperLevel and LowerLevel read as 0 when absent.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class GeoItem
+        
+        Private searchStringField As String
+        
+        Private resultLevelField As Integer
+        
+        Private upperLevelField As Integer
+        
+        Private lowerLevelField As Integer
+        
+        Private resultCodeField As String
+        
+        Private resultAddressField As String
+        
+        Private resultRestAddressField As String
+        
+        Private resultKanaField As String
+        
+        Private resultKataKanaField As String
+        
+        Private resultZipField As String
+        
+        Private lonField As String
+        
+        Private latField As String
+        
+        Private tagField As String
+        
+        Public Property SearchString() As String
+            Get
+                Return Me.searchStringField
+            End Get
+            Set
+                Me.searchStringField = value
+            End Set
+        End Property
+        
+        Public Property ResultLevel() As Integer
+            Get
+                Return Me.resultLevelField
+            End Get
+            Set
+                Me.resultLevelField = value
+            End Set
+        End Property
+        
+        Public Property UpperLevel() As Integer
+            Get
+                Return Me.upperLevelField
+            End Get
+            Set
+                Me.upperLevelField = value
+            End Set
+        End Property
+        
+        Public Property LowerLevel() As Integer
+            Get
+                Return Me.lowerLevelField
+            End Get
+            Set
+                Me.lowerLevelField = value
+            End Set
+        End Property
+        
+        Public Property ResultCode() As String
+            Get
+                Return Me.resultCodeField
+            End Get
+            Set
+                Me.resultCodeField = value
+            End Set
+        End Property
+        
+        Public Property ResultAddress() As String
+            Get
+                Return Me.resultAddressField
+            End Get
+            Set
+                Me.resultAddressField = value
+            End Set
+        End Property
+        
+        Public Property ResultRestAddress() As String
+            Get
+                Return Me.resultRestAddressField
+            End Get
+            Set
+                Me.resultRestAddressField = value
+            End Set
+        End Property
+        
+        Public Property ResultKana() As String
+            Get
+                Return Me.resultKanaField
+            End Get
+            Set
+                Me.resultKanaField = value
+            End Set
+        End Property
+        
+        Public Property ResultKataKana() As String
+            Get
+                Return Me.resultKataKanaField
+            End Get
+            Set
+                Me.resultKataKanaField = value
+            End Set
+        End Property
+        
+        Public Property ResultZip() As String
+            Get
+                Return Me.resultZipField
+            End Get
+            Set
+                Me.resultZipField = value
+            End Set
+        End Property
+        
+        Public Property Lon() As String
+            Get
+                Return Me.lonField
+            End Get
+            Set
+                Me.lonField = value
+            End Set
+        End Property
+        
+        Public Property Lat() As String
+            Get
+                Return Me.latField
+            End Get
+            Set
+                Me.latField = value
+            End Set
+        End Property
+        
+        Public Property Tag() As String
+            Get
+                Return Me.tagField
+            End Get
+            Set
+                Me.tagField = value
+            End Set
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Sent through GeoCommand.Param. SearchEnumString is its only reference member, so it alone
+    ''' can be left out of the XML. The four Integers are always written, as 0 if unset.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
+    Public Class Param
+        
+        Private datumField As Integer
+        
+        Private coordinateFormatField As Integer
+        
+        Private addressLevelField As Integer
+        
+        Private searchEnumStringField As String
+        
+        Private searchFlagField As Integer
+        
+        Public Property Datum() As Integer
+            Get
+                Return Me.datumField
+            End Get
+            Set
+                Me.datumField = value
+            End Set
+        End Property
+        
+        Public Property CoordinateFormat() As Integer
+            Get
+                Return Me.coordinateFormatField
+            End Get
+            Set
+                Me.coordinateFormatField = value
+            End Set
+        End Property
+        
+        Public Property AddressLevel() As Integer
+            Get
+                Return Me.addressLevelField
+            End Get
+            Set
+                Me.addressLevelField = value
+            End Set
+        End Property
+        
+        Public Property SearchEnumString() As String
+            Get
+                Return Me.searchEnumStringField
+            End Get
+            Set
+                Me.searchEnumStringField = value
+            End Set
+        End Property
+        
+        Public Property SearchFlag() As Integer
+            Get
+                Return Me.searchFlagField
+            End Get
+            Set
+                Me.searchFlagField = value
+            End Set
+        End Property
+    End Class
+End Namespace
+
+Namespace GCService
+    
+    ''' <summary>
+    ''' Completion data for the asynchronous InvokeService call. The results array holds the return
+    ''' value at index 0, followed by the out values in the order the proxy stores them. Every
+    ''' property below hard-codes its index, so any change to that order must be mirrored here.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Web.Services.WebServiceBindingAttribute(Name:="ACTGCWSSoap", [Namespace]:="http://distcalc.zalsano.co.jp/GCWS")>  _
-    Public Class ACTGCWS
-        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class InvokeServiceCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
         
         ''' <summary>
-        ''' One completion callback per operation. Each is created the first time that operation is
-        ''' started asynchronously, then reused for every later call.
+        ''' Friend, so only this assembly creates these objects. The array is kept by reference, not
+        ''' copied.
         ''' </summary>
-        Private InvokeServiceOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private InvokeServiceSeparateOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private SearchAddressOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private SearchAddressCodeOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private CountLowerAddressByCodeOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private EnumLowerAddressByCodeOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private CreateFullAddressByCodeOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private GetNearestAddressOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private SearchZipOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private CountAddressByZipOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private EnumAddressByZipOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private GetGCWSMessageOperationCompleted As System.Threading.SendOrPostCallback
-        
-        ''' <summary>
-        ''' True once the caller chooses a credentials setting, or once the endpoint is anything
-        ''' other than a localhost service. While it stays False, moving the Url from a localhost
-        ''' service to a remote one turns default credentials back off.
-        ''' </summary>
-        Private useDefaultCredentialsSetExplicitly As Boolean
-        
-        ''' <summary>
-        ''' The endpoint comes from application settings, so changing that setting moves every new
-        ''' instance. The assignment goes through the shadowing Url setter. The base Url is still
-        ''' Nothing at that point, so the setter's local-to-remote check cannot fire here.
-        ''' </summary>
-        Public Sub New()
-            MyBase.New
-            Me.Url = My.MySettings.Default.DcwsSampleCalcRoute_GCService_ACTGCWS
-            ' A localhost service on port 1024 or above gets the Windows identity by default. The
-            ' flag stays False so that a later move to a remote Url can undo this.
-            If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
-                Me.UseDefaultCredentials = true
-                Me.useDefaultCredentialsSetExplicitly = false
-            Else
-                ' For any other endpoint the credentials setting is treated as already decided, so
-                ' later Url changes never alter it.
-                Me.useDefaultCredentialsSetExplicitly = true
-            End If
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
         End Sub
         
-        ''' <summary>
-        ''' Shadows, not Overrides. Code that reaches this object through a SoapHttpClientProtocol
-        ''' reference sets the base Url directly and skips the credentials bookkeeping below.
-        ''' </summary>
-        Public Shadows Property Url() As String
+        Public ReadOnly Property Result() As Boolean
             Get
-                Return MyBase.Url
+                ' Throws TargetInvocationException wrapping Error if the call failed, and
+                ' InvalidOperationException if it was cancelled. Handlers should test Error and
+                ' Cancelled before reading any result property.
+                Me.RaiseExceptionIfNecessary
+                ' Under Option Strict this is a runtime conversion from Object, so a Nothing entry
+                ' gives False instead of throwing.
+                Return CType(Me.results(0),Boolean)
             End Get
-            Set
-                ' The old Url must be checked before it is replaced. Default credentials are
-                ' dropped only when all three hold: leaving a localhost service, the caller never
-                ' set credentials, and the new Url is not localhost. This keeps the Windows
-                ' identity from being sent to a remote host just because it was on for a local
-                ' one.
-                If (((Me.IsLocalFileSystemWebService(MyBase.Url) = true)  _
-                            AndAlso (Me.useDefaultCredentialsSetExplicitly = false))  _
-                            AndAlso (Me.IsLocalFileSystemWebService(value) = false)) Then
-                    ' Sets the base property directly. Going through the shadowing property would
-                    ' mark the choice as explicit and stop later Url changes from adjusting it.
-                    MyBase.UseDefaultCredentials = false
-                End If
-                MyBase.Url = value
-            End Set
         End Property
         
-        ''' <summary>
-        ''' Any assignment through this property counts as the caller's own choice, even setting the
-        ''' value it already has. From then on Url changes leave credentials alone. Setting it
-        ''' through a base-class reference does not set the flag.
-        ''' </summary>
-        Public Shadows Property UseDefaultCredentials() As Boolean
+        Public ReadOnly Property GCWSGeoCommand() As GeoCommand
             Get
-                Return MyBase.UseDefaultCredentials
+                Me.RaiseExceptionIfNecessary
+                ' A reference cast: Nothing stays Nothing, and an object of another type throws
+                ' InvalidCastException.
+                Return CType(Me.results(1),GeoCommand)
             End Get
-            Set
-                MyBase.UseDefaultCredentials = value
-                Me.useDefaultCredentialsSetExplicitly = true
-            End Set
         End Property
-        
-        ''' <summary>
-        ''' Each event fires only from the matching completion callback. If no handler is attached
-        ''' when a call finishes, the results, including any error, are discarded silently.
-        ''' </summary>
-        Public Event InvokeServiceCompleted As InvokeServiceCompletedEventHandler
-        
-        Public Event InvokeServiceSeparateCompleted As InvokeServiceSeparateCompletedEventHandler
-        
-        Public Event SearchAddressCompleted As SearchAddressCompletedEventHandler
-        
-        Public Event SearchAddressCodeCompleted As SearchAddressCodeCompletedEventHandler
-        
-        Public Event CountLowerAddressByCodeCompleted As CountLowerAddressByCodeCompletedEventHandler
-        
-        Public Event EnumLowerAddressByCodeCompleted As EnumLowerAddressByCodeCompletedEventHandler
-        
-        Public Event CreateFullAddressByCodeCompleted As CreateFullAddressByCodeCompletedEventHandler
-        
-        Public Event GetNearestAddressCompleted As GetNearestAddressCompletedEventHandler
-        
-        Public Event SearchZipCompleted As SearchZipCompletedEventHandler
-        
-        Public Event CountAddressByZipCompleted As CountAddressByZipCompletedEventHandler
-        
-        Public Event EnumAddressByZipCompleted As EnumAddressByZipCompletedEventHandler
-        
-        Public Event GetGCWSMessageCompleted As GetGCWSMessageCompletedEventHandler
-        
-        ''' <summary>
-        ''' The action and the request and response namespaces must match the service binding
-        ''' exactly, because the server dispatches on them. Wrapped literal style means ByRef
-        ''' parameters travel both ways: they are sent in the request and replaced from the reply.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/InvokeService", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function InvokeService(ByRef GCWSGeoCommand As GeoCommand) As Boolean
-            ' Invoke returns the method's return value at index 0, then each ByRef parameter in
-            ' declaration order. The command is sent as given, and the caller's variable is
-            ' replaced with the instance the service sends back.
-            Dim results() As Object = Me.Invoke("InvokeService", New Object() {GCWSGeoCommand})
-            GCWSGeoCommand = CType(results(1),GeoCommand)
-            Return CType(results(0),Boolean)
-        End Function
-        
-        ''' <summary>
-        ''' The asynchronous forms take ByVal parameters. The updated values are available only from
-        ''' the event arguments, never through the variables passed in.
-        ''' </summary>
-        Public Overloads Sub InvokeServiceAsync(ByVal GCWSGeoCommand As GeoCommand)
-            Me.InvokeServiceAsync(GCWSGeoCommand, Nothing)
-        End Sub
-        
-        Public Overloads Sub InvokeServiceAsync(ByVal GCWSGeoCommand As GeoCommand, ByVal userState As Object)
-            ' The check keeps one delegate per operation instead of allocating a new one on every
-            ' call.
-            If (Me.InvokeServiceOperationCompleted Is Nothing) Then
-                Me.InvokeServiceOperationCompleted = AddressOf Me.OnInvokeServiceOperationCompleted
-            End If
-            ' InvokeAsync posts completion through the synchronization context captured when the
-            ' call starts. A call started on the Windows Forms UI thread therefore raises its
-            ' event on that thread. userState is the key CancelAsync uses, so it must not match
-            ' the userState of another call still pending.
-            Me.InvokeAsync("InvokeService", New Object() {GCWSGeoCommand}, Me.InvokeServiceOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnInvokeServiceOperationCompleted(ByVal arg As Object)
-            ' The event's backing field is read first so that no event arguments are built when
-            ' nobody listens. A failed or cancelled call also ends here. Its Error and Cancelled
-            ' values are only passed on, never thrown.
-            If (Not (Me.InvokeServiceCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent InvokeServiceCompleted(Me, New InvokeServiceCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/InvokeServiceSeparate", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function InvokeServiceSeparate(ByVal inCommand As String, ByVal inEnviron As Environ, ByVal inParam As Param, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByVal inGeoItems() As GeoItem, ByRef outResultMessage As String, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef outGeoItems() As GeoItem, ByRef outGeoInfo As GeoInfo) As Boolean
-            ' outResultMessage, outGeoItems and outGeoInfo are sent in the request as well as read
-            ' from the reply, so whatever they hold on entry goes to the service.
-            Dim results() As Object = Me.Invoke("InvokeServiceSeparate", New Object() {inCommand, inEnviron, inParam, inGeoItems, outResultMessage, outGeoItems, outGeoInfo})
-            ' Reply order is the return value at 0, then the message at 1, the items at 2 and the
-            ' GeoInfo at 3. It must stay in step with the parameter order in the method signature.
-            outResultMessage = CType(results(1),String)
-            outGeoItems = CType(results(2),GeoItem())
-            outGeoInfo = CType(results(3),GeoInfo)
-            Return CType(results(0),Boolean)
-        End Function
-        
-        ''' <summary>
-        ''' The "out" parameters are ByVal here. They are only sent, and the values the service
-        ''' returns appear solely in the completion event arguments.
-        ''' </summary>
-        Public Overloads Sub InvokeServiceSeparateAsync(ByVal inCommand As String, ByVal inEnviron As Environ, ByVal inParam As Param, ByVal inGeoItems() As GeoItem, ByVal outResultMessage As String, ByVal outGeoItems() As GeoItem, ByVal outGeoInfo As GeoInfo)
-            Me.InvokeServiceSeparateAsync(inCommand, inEnviron, inParam, inGeoItems, outResultMessage, outGeoItems, outGeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub InvokeServiceSeparateAsync(ByVal inCommand As String, ByVal inEnviron As Environ, ByVal inParam As Param, ByVal inGeoItems() As GeoItem, ByVal outResultMessage As String, ByVal outGeoItems() As GeoItem, ByVal outGeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.InvokeServiceSeparateOperationCompleted Is Nothing) Then
-                Me.InvokeServiceSeparateOperationCompleted = AddressOf Me.OnInvokeServiceSeparateOperationCompleted
-            End If
-            Me.InvokeAsync("InvokeServiceSeparate", New Object() {inCommand, inEnviron, inParam, inGeoItems, outResultMessage, outGeoItems, outGeoInfo}, Me.InvokeServiceSeparateOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnInvokeServiceSeparateOperationCompleted(ByVal arg As Object)
-            If (Not (Me.InvokeServiceSeparateCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent InvokeServiceSeparateCompleted(Me, New InvokeServiceSeparateCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/SearchAddress", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function SearchAddress( _
-                    ByVal Environ As Environ,  _
-                    ByVal Param As CommonParam,  _
-                    ByVal SearchAddressLevel As Integer,  _
-                    <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As SearchAddressItem,  _
-                    ByRef GeoInfo As GeoInfo) As Integer
-            ' The Integer return value is the service's own status and is passed through
-            ' unchecked. Items and GeoInfo are replaced from the reply at indexes 1 and 2, even if
-            ' the caller passed Nothing.
-            Dim results() As Object = Me.Invoke("SearchAddress", New Object() {Environ, Param, SearchAddressLevel, Items, GeoInfo})
-            Items = CType(results(1),SearchAddressItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        ''' <summary>
-        ''' SearchAddressLevel is sent as given and is not range-checked on this side.
-        ''' </summary>
-        Public Overloads Sub SearchAddressAsync( _
-                    ByVal Environ As Environ,  _
-                    ByVal Param As CommonParam,  _
-                    ByVal SearchAddressLevel As Integer,  _
-                    ByVal Items() As SearchAddressItem,  _
-                    ByVal GeoInfo As GeoInfo)
-            Me.SearchAddressAsync(Environ, Param, SearchAddressLevel, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub SearchAddressAsync( _
-                    ByVal Environ As Environ,  _
-                    ByVal Param As CommonParam,  _
-                    ByVal SearchAddressLevel As Integer,  _
-                    ByVal Items() As SearchAddressItem,  _
-                    ByVal GeoInfo As GeoInfo,  _
-                    ByVal userState As Object)
-            If (Me.SearchAddressOperationCompleted Is Nothing) Then
-                Me.SearchAddressOperationCompleted = AddressOf Me.OnSearchAddressOperationCompleted
-            End If
-            Me.InvokeAsync("SearchAddress", New Object() {Environ, Param, SearchAddressLevel, Items, GeoInfo}, Me.SearchAddressOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnSearchAddressOperationCompleted(ByVal arg As Object)
-            If (Not (Me.SearchAddressCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent SearchAddressCompleted(Me, New SearchAddressCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/SearchAddressCode", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function SearchAddressCode(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As SearchAddressCodeItem, ByRef GeoInfo As GeoInfo) As Integer
-            ' Same layout as SearchAddress without the level: status at 0, items at 1, GeoInfo at
-            ' 2.
-            Dim results() As Object = Me.Invoke("SearchAddressCode", New Object() {Environ, Param, Items, GeoInfo})
-            Items = CType(results(1),SearchAddressCodeItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub SearchAddressCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As SearchAddressCodeItem, ByVal GeoInfo As GeoInfo)
-            Me.SearchAddressCodeAsync(Environ, Param, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub SearchAddressCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As SearchAddressCodeItem, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.SearchAddressCodeOperationCompleted Is Nothing) Then
-                Me.SearchAddressCodeOperationCompleted = AddressOf Me.OnSearchAddressCodeOperationCompleted
-            End If
-            Me.InvokeAsync("SearchAddressCode", New Object() {Environ, Param, Items, GeoInfo}, Me.SearchAddressCodeOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnSearchAddressCodeOperationCompleted(ByVal arg As Object)
-            If (Not (Me.SearchAddressCodeCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent SearchAddressCodeCompleted(Me, New SearchAddressCodeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' The parameter is named SearchAddressCode1 only because a method already uses the name
-        ''' SearchAddressCode. The XmlElement attribute keeps the wire element as SearchAddressCode,
-        ''' and renaming that element would break the request.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/CountLowerAddressByCode", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function CountLowerAddressByCode(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlElementAttribute("SearchAddressCode")> ByVal SearchAddressCode1 As String, ByRef Count As Integer, ByRef GeoInfo As GeoInfo) As Integer
-            ' Count is ByRef and so is sent in the request. Its value on entry is serialized, and
-            ' then it is replaced by the count the service returns.
-            Dim results() As Object = Me.Invoke("CountLowerAddressByCode", New Object() {Environ, Param, SearchAddressCode1, Count, GeoInfo})
-            ' The count arrives at index 1 and the GeoInfo at index 2. The status at index 0 is
-            ' returned separately, so a caller should check it before trusting the count.
-            Count = CType(results(1),Integer)
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub CountLowerAddressByCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchAddressCode1 As String, ByVal Count As Integer, ByVal GeoInfo As GeoInfo)
-            Me.CountLowerAddressByCodeAsync(Environ, Param, SearchAddressCode1, Count, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub CountLowerAddressByCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchAddressCode1 As String, ByVal Count As Integer, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.CountLowerAddressByCodeOperationCompleted Is Nothing) Then
-                Me.CountLowerAddressByCodeOperationCompleted = AddressOf Me.OnCountLowerAddressByCodeOperationCompleted
-            End If
-            Me.InvokeAsync("CountLowerAddressByCode", New Object() {Environ, Param, SearchAddressCode1, Count, GeoInfo}, Me.CountLowerAddressByCodeOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnCountLowerAddressByCodeOperationCompleted(ByVal arg As Object)
-            If (Not (Me.CountLowerAddressByCodeCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent CountLowerAddressByCodeCompleted(Me, New CountLowerAddressByCodeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/EnumLowerAddressByCode", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function EnumLowerAddressByCode(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlElementAttribute("SearchAddressCode")> ByVal SearchAddressCode1 As String, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As AddressItem, ByRef GeoInfo As GeoInfo) As Integer
-            ' Lists the entries under the given code. Items is replaced from the reply at index 1.
-            Dim results() As Object = Me.Invoke("EnumLowerAddressByCode", New Object() {Environ, Param, SearchAddressCode1, Items, GeoInfo})
-            Items = CType(results(1),AddressItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub EnumLowerAddressByCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchAddressCode1 As String, ByVal Items() As AddressItem, ByVal GeoInfo As GeoInfo)
-            Me.EnumLowerAddressByCodeAsync(Environ, Param, SearchAddressCode1, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub EnumLowerAddressByCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchAddressCode1 As String, ByVal Items() As AddressItem, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.EnumLowerAddressByCodeOperationCompleted Is Nothing) Then
-                Me.EnumLowerAddressByCodeOperationCompleted = AddressOf Me.OnEnumLowerAddressByCodeOperationCompleted
-            End If
-            Me.InvokeAsync("EnumLowerAddressByCode", New Object() {Environ, Param, SearchAddressCode1, Items, GeoInfo}, Me.EnumLowerAddressByCodeOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnEnumLowerAddressByCodeOperationCompleted(ByVal arg As Object)
-            If (Not (Me.EnumLowerAddressByCodeCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent EnumLowerAddressByCodeCompleted(Me, New EnumLowerAddressByCodeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/CreateFullAddressByCode", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function CreateFullAddressByCode(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As CreateFullAddressByCodeItem, ByRef GeoInfo As GeoInfo) As Integer
-            ' Items goes out as the request and comes back replaced by the service's copy. Any
-            ' item references the caller kept beforehand are not updated.
-            Dim results() As Object = Me.Invoke("CreateFullAddressByCode", New Object() {Environ, Param, Items, GeoInfo})
-            Items = CType(results(1),CreateFullAddressByCodeItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub CreateFullAddressByCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As CreateFullAddressByCodeItem, ByVal GeoInfo As GeoInfo)
-            Me.CreateFullAddressByCodeAsync(Environ, Param, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub CreateFullAddressByCodeAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As CreateFullAddressByCodeItem, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.CreateFullAddressByCodeOperationCompleted Is Nothing) Then
-                Me.CreateFullAddressByCodeOperationCompleted = AddressOf Me.OnCreateFullAddressByCodeOperationCompleted
-            End If
-            Me.InvokeAsync("CreateFullAddressByCode", New Object() {Environ, Param, Items, GeoInfo}, Me.CreateFullAddressByCodeOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnCreateFullAddressByCodeOperationCompleted(ByVal arg As Object)
-            If (Not (Me.CreateFullAddressByCodeCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent CreateFullAddressByCodeCompleted(Me, New CreateFullAddressByCodeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/GetNearestAddress", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function GetNearestAddress(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As GetNearestAddressItem, ByRef GeoInfo As GeoInfo) As Integer
-            ' Items and GeoInfo are replaced from the reply. The status at index 0 is returned
-            ' without interpretation.
-            Dim results() As Object = Me.Invoke("GetNearestAddress", New Object() {Environ, Param, Items, GeoInfo})
-            Items = CType(results(1),GetNearestAddressItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub GetNearestAddressAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As GetNearestAddressItem, ByVal GeoInfo As GeoInfo)
-            Me.GetNearestAddressAsync(Environ, Param, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub GetNearestAddressAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As GetNearestAddressItem, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.GetNearestAddressOperationCompleted Is Nothing) Then
-                Me.GetNearestAddressOperationCompleted = AddressOf Me.OnGetNearestAddressOperationCompleted
-            End If
-            Me.InvokeAsync("GetNearestAddress", New Object() {Environ, Param, Items, GeoInfo}, Me.GetNearestAddressOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnGetNearestAddressOperationCompleted(ByVal arg As Object)
-            If (Not (Me.GetNearestAddressCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent GetNearestAddressCompleted(Me, New GetNearestAddressCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/SearchZip", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function SearchZip(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As SearchZipItem, ByRef GeoInfo As GeoInfo) As Integer
-            ' Same layout as the other item searches: status at 0, items at 1, GeoInfo at 2.
-            Dim results() As Object = Me.Invoke("SearchZip", New Object() {Environ, Param, Items, GeoInfo})
-            Items = CType(results(1),SearchZipItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub SearchZipAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As SearchZipItem, ByVal GeoInfo As GeoInfo)
-            Me.SearchZipAsync(Environ, Param, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub SearchZipAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal Items() As SearchZipItem, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.SearchZipOperationCompleted Is Nothing) Then
-                Me.SearchZipOperationCompleted = AddressOf Me.OnSearchZipOperationCompleted
-            End If
-            Me.InvokeAsync("SearchZip", New Object() {Environ, Param, Items, GeoInfo}, Me.SearchZipOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnSearchZipOperationCompleted(ByVal arg As Object)
-            If (Not (Me.SearchZipCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent SearchZipCompleted(Me, New SearchZipCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' SearchZip1 is serialized as the element SearchZip, for the same name-clash reason as in
-        ''' CountLowerAddressByCode.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/CountAddressByZip", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function CountAddressByZip(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlElementAttribute("SearchZip")> ByVal SearchZip1 As String, ByRef Count As Integer, ByRef GeoInfo As GeoInfo) As Integer
-            ' As in CountLowerAddressByCode, the caller's Count value is sent and then overwritten
-            ' by the reply at index 1.
-            Dim results() As Object = Me.Invoke("CountAddressByZip", New Object() {Environ, Param, SearchZip1, Count, GeoInfo})
-            Count = CType(results(1),Integer)
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub CountAddressByZipAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchZip1 As String, ByVal Count As Integer, ByVal GeoInfo As GeoInfo)
-            Me.CountAddressByZipAsync(Environ, Param, SearchZip1, Count, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub CountAddressByZipAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchZip1 As String, ByVal Count As Integer, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.CountAddressByZipOperationCompleted Is Nothing) Then
-                Me.CountAddressByZipOperationCompleted = AddressOf Me.OnCountAddressByZipOperationCompleted
-            End If
-            Me.InvokeAsync("CountAddressByZip", New Object() {Environ, Param, SearchZip1, Count, GeoInfo}, Me.CountAddressByZipOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnCountAddressByZipOperationCompleted(ByVal arg As Object)
-            If (Not (Me.CountAddressByZipCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent CountAddressByZipCompleted(Me, New CountAddressByZipCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/EnumAddressByZip", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function EnumAddressByZip(ByVal Environ As Environ, ByVal Param As CommonParam, <System.Xml.Serialization.XmlElementAttribute("SearchZip")> ByVal SearchZip1 As String, <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=false)> ByRef Items() As ZipItem, ByRef GeoInfo As GeoInfo) As Integer
-            ' Items at index 1 replaces the caller's array, which may be Nothing on entry.
-            Dim results() As Object = Me.Invoke("EnumAddressByZip", New Object() {Environ, Param, SearchZip1, Items, GeoInfo})
-            Items = CType(results(1),ZipItem())
-            GeoInfo = CType(results(2),GeoInfo)
-            Return CType(results(0),Integer)
-        End Function
-        
-        Public Overloads Sub EnumAddressByZipAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchZip1 As String, ByVal Items() As ZipItem, ByVal GeoInfo As GeoInfo)
-            Me.EnumAddressByZipAsync(Environ, Param, SearchZip1, Items, GeoInfo, Nothing)
-        End Sub
-        
-        Public Overloads Sub EnumAddressByZipAsync(ByVal Environ As Environ, ByVal Param As CommonParam, ByVal SearchZip1 As String, ByVal Items() As ZipItem, ByVal GeoInfo As GeoInfo, ByVal userState As Object)
-            If (Me.EnumAddressByZipOperationCompleted Is Nothing) Then
-                Me.EnumAddressByZipOperationCompleted = AddressOf Me.OnEnumAddressByZipOperationCompleted
-            End If
-            Me.InvokeAsync("EnumAddressByZip", New Object() {Environ, Param, SearchZip1, Items, GeoInfo}, Me.EnumAddressByZipOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnEnumAddressByZipOperationCompleted(ByVal arg As Object)
-            If (Not (Me.EnumAddressByZipCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent EnumAddressByZipCompleted(Me, New EnumAddressByZipCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://distcalc.zalsano.co.jp/GCWS/GetGCWSMessage", RequestNamespace:="http://distcalc.zalsano.co.jp/GCWS", ResponseNamespace:="http://distcalc.zalsano.co.jp/GCWS", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function GetGCWSMessage(ByVal Environ As Environ, ByVal MsgNumber As Integer) As String
-            ' Only the return value comes back, because this operation has no ByRef parameters.
-            ' MsgNumber is sent as given, and the message text is whatever the service returns for
-            ' it.
-            Dim results() As Object = Me.Invoke("GetGCWSMessage", New Object() {Environ, MsgNumber})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub GetGCWSMessageAsync(ByVal Environ As Environ, ByVal MsgNumber As Integer)
-            Me.GetGCWSMessageAsync(Environ, MsgNumber, Nothing)
-        End Sub
-        
-        Public Overloads Sub GetGCWSMessageAsync(ByVal Environ As Environ, ByVal MsgNumber As Integer, ByVal userState As Object)
-            If (Me.GetGCWSMessageOperationCompleted Is Nothing) Then
-                Me.GetGCWSMessageOperationCompleted = AddressOf Me.OnGetGCWSMessageOperationCompleted
-            End If
-            Me.InvokeAsync("GetGCWSMessage", New Object() {Environ, MsgNumber}, Me.GetGCWSMessageOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnGetGCWSMessageOperationCompleted(ByVal arg As Object)
-            If (Not (Me.GetGCWSMessageCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent GetGCWSMessageCompleted(Me, New GetGCWSMessageCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' Cancels only the pending call started with this same userState. Calls started through
-        ''' the overloads without userState pass Nothing and cannot be picked out this way. A
-        ''' cancelled call still raises its Completed event, with Cancelled set.
-        ''' </summary>
-        Public Shadows Sub CancelAsync(ByVal userState As Object)
-            MyBase.CancelAsync(userState)
-        End Sub
-        
-        ''' <summary>
-        ''' Decides whether default credentials are turned on automatically. Only a localhost host
-        ''' on port 1024 or above counts, so localhost on port 80 is treated as remote.
-        ''' </summary>
-        Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
-            ' A Nothing Url counts as not local, which is also the state of the base Url during
-            ' the first assignment in the constructor.
-            If ((url Is Nothing)  _
-                        OrElse (url Is String.Empty)) Then
-                Return false
-            End If
-            ' System.Uri throws UriFormatException for a relative or malformed string. That
-            ' exception leaves the Url setter, or the constructor when the setting holds such a
-            ' value, before anything is assigned.
-            Dim wsUri As System.Uri = New System.Uri(url)
-            ' The host comparison ignores case, so LOCALHOST and localhost both match. A loopback
-            ' IP address does not match, because only the host name is compared.
-            If ((wsUri.Port >= 1024)  _
-                        AndAlso (String.Compare(wsUri.Host, "localHost", System.StringComparison.OrdinalIgnoreCase) = 0)) Then
-                Return true
-            End If
-            Return false
-        End Function
     End Class
     
+    ''' <summary>
+    ''' Returns the envelope pieces separately: the Boolean result at index 0, then the message,
+    ''' items and info at indexes 1 to 3.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class InvokeServiceSeparateCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Boolean
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Boolean)
+            End Get
+        End Property
+        
+        ''' <summary>
+        ''' These properties keep the out-prefixed parameter names, including the lower-case first
+        ''' letter, so their casing differs from the other classes.
+        ''' </summary>
+        Public ReadOnly Property outResultMessage() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),String)
+            End Get
+        End Property
+        
+        Public ReadOnly Property outGeoItems() As GeoItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property outGeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(3),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' The search completion classes that follow share one layout. Index 0 is an Integer result,
+    ''' index 1 holds the items array or a count, and index 2 holds the GeoInfo. The meaning of the
+    ''' Integer result is set by the service, not here.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class SearchAddressCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                ' A Nothing entry converts to 0, so a missing result cannot be told apart from a
+                ' real 0.
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As SearchAddressItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                ' The items array may be Nothing or empty, so callers check both before indexing.
+                Return CType(Me.results(1),SearchAddressItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class SearchAddressCodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As SearchAddressCodeItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),SearchAddressCodeItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CountLowerAddressByCodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        ''' <summary>
+        ''' Count sits at index 1, where the other search classes keep their items array. It reads
+        ''' as 0 if that entry is Nothing.
+        ''' </summary>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class EnumLowerAddressByCodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As AddressItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),AddressItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CreateFullAddressByCodeCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As CreateFullAddressByCodeItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),CreateFullAddressByCodeItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetNearestAddressCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As GetNearestAddressItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),GetNearestAddressItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class SearchZipCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As SearchZipItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),SearchZipItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Same layout as CountLowerAddressByCodeCompletedEventArgs: a result, a count and GeoInfo.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CountAddressByZipCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Count() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class EnumAddressByZipCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As Integer
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Integer)
+            End Get
+        End Property
+        
+        Public ReadOnly Property Items() As ZipItem()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(1),ZipItem())
+            End Get
+        End Property
+        
+        Public ReadOnly Property GeoInfo() As GeoInfo
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(2),GeoInfo)
+            End Get
+        End Property
+    End Class
+    
+    ''' <summary>
+    ''' Holds only a String at index 0. No GeoInfo comes with this call.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetGCWSMessageCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                ' A Nothing entry stays Nothing and does not throw.
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+    End Class
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub InvokeServiceCompletedEventHandler(ByVal sender As Object, ByVal e As InvokeServiceCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub InvokeServiceSeparateCompletedEventHandler(ByVal sender As Object, ByVal e As InvokeServiceSeparateCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SearchAddressCompletedEventHandler(ByVal sender As Object, ByVal e As SearchAddressCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SearchAddressCodeCompletedEventHandler(ByVal sender As Object, ByVal e As SearchAddressCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CountLowerAddressByCodeCompletedEventHandler(ByVal sender As Object, ByVal e As CountLowerAddressByCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub EnumLowerAddressByCodeCompletedEventHandler(ByVal sender As Object, ByVal e As EnumLowerAddressByCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CreateFullAddressByCodeCompletedEventHandler(ByVal sender As Object, ByVal e As CreateFullAddressByCodeCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetNearestAddressCompletedEventHandler(ByVal sender As Object, ByVal e As GetNearestAddressCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub SearchZipCompletedEventHandler(ByVal sender As Object, ByVal e As SearchZipCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub CountAddressByZipCompletedEventHandler(ByVal sender As Object, ByVal e As CountAddressByZipCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub EnumAddressByZipCompletedEventHandler(ByVal sender As Object, ByVal e As EnumAddressByZipCompletedEventArgs)
+
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>
+    Public Delegate Sub GetGCWSMessageCompletedEventHandler(ByVal sender As Object, ByVal e As GetGCWSMessageCompletedEventArgs)
+
 End Namespace
