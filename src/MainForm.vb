@@ -133,7 +133,7 @@ Public Class MainForm
     End Function
 
     Private Shared Function SelectNwInfo(nwInfos() As DCAdmin.NWInfo, pattern As String) As DCAdmin.NWInfo
-        Return nwInfos.Where(Function(nwInfo) System.Text.RegularExpressions.Regex.IsMatch(nwInfo.NWID.ToString(), pattern)).OrderByDescending(Function(nwInfo) nwInfo.NWID).Select(Function(nwInfo As DCAdmin.NWInfo) nwInfo).FirstOrDefault()
+        Return nwInfos.Where(Function(nwInfo) System.Text.RegularExpressions.Regex.IsMatch(nwInfo.NWID.ToString(), pattern)).OrderByDescending(Function(nwInfo) nwInfo.NWID).FirstOrDefault()
     End Function
 
     Private Shared Function ReadCsvFile(path As String) As CsvRecord()

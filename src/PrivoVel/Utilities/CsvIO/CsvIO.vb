@@ -41,10 +41,8 @@ Namespace PrivoVel.Utilities.CsvIO
                 Select Case Delimiter
                     Case Delimiter.Comma
                         character = ","c
-                        Exit Select
                     Case Delimiter.Tab
                         character = ControlChars.Tab
-                        Exit Select
                 End Select
 
                 Return character
@@ -218,7 +216,7 @@ Namespace PrivoVel.Utilities.CsvIO
 
             ' WriteLine(Object) writes record.ToString() followed by Writer.NewLine, so an empty
             ' record produces an empty line.
-            Writer.WriteLine(CObj(record))
+            Writer.WriteLine(record)
         End Sub
 
         ''' <summary>
